@@ -3,6 +3,8 @@
  * and their driver cannot be had here, so this keeps each tower's five tier states in memory.
  * Built as libslma_x64.so and libslma.so, the names Mono loads for the two Declares in
  * src/dll_comm.vb. SLMA_DEVICES sets how many towers are attached (2 when unset).
+ * SLMA_NO_ANSWER names a tower whose next status read fails once, as a tower that does not
+ * answer; the variable is cleared then.
  */
 #include <stdlib.h>
 
@@ -35,8 +37,13 @@ int SetUsbDevice(void)
 
 int GetDeviceStatus(int idx, char *t1, char *t2, char *t3, char *t4, char *t5)
 {
+    const char *silent = getenv("SLMA_NO_ANSWER");
     if (!known(idx))
         return 0;
+    if (silent && atoi(silent) == idx) {
+        unsetenv("SLMA_NO_ANSWER");
+        return 0;
+    }
     *t1 = tier_state(idx, 0);
     *t2 = tier_state(idx, 1);
     *t3 = tier_state(idx, 2);
