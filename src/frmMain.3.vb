@@ -65,8 +65,10 @@ Partial Public Class frmMain
             If Not (return_value = 1) Then
                 If MsgBox("Action could not be completed. Try again?", MsgBoxStyle.RetryCancel) = MsgBoxResult.Retry Then
                     ' A retry runs the whole search again from the start, which clears the text
-                    ' box and disables every panel first.
+                    ' box and disables every panel first. That search lists every device, so this
+                    ' one ends here.
                     Call btn_list_Click(senderObject, noArgs)
+                    Exit Sub
                 Else
                     ' Cancel leaves the remaining devices unlisted and skips "... ready!".
                     Exit Sub

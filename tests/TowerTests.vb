@@ -66,6 +66,17 @@ Public Class TowerTests
             Assert.EndsWith("... ready!", form.txt_list.Text)
             Assert.Equal({True, True, False, False}, {form.ST1.Enabled, form.ST2.Enabled, form.ST3.Enabled, form.ST4.Enabled})
 
+            ' Tower 1 misses its status read: Retry searches again, and only that search stands.
+            Assert.Equal(1, dll_comm.SetDeviceStatus(1, "2"c, "X"c, "X"c, "X"c, "X"c))
+            Environment.SetEnvironmentVariable("SLMA_NO_ANSWER", "1")
+            Using retry = MessageBoxes.Answer(DialogResult.Retry)
+                form.btn_list.PerformClick()
+                Assert.False(retry.Enabled)
+            End Using
+            Assert.Equal(2, Split(form.txt_list.Text, "Device ID:1").Length)
+            Assert.EndsWith("... ready!", form.txt_list.Text)
+            Assert.Equal(Colour(LitLamps(1)), Lamp(form, 1, 1))
+
             Environment.SetEnvironmentVariable("SLMA_DEVICES", "0")
             form.btn_list.PerformClick()
             Assert.StartsWith("No USB Terminal Element found.", form.txt_list.Text)
