@@ -17,6 +17,7 @@ Partial Public Class frmMain
         Dim myPen As New System.Drawing.Pen(Color.Red, 2)
         Dim myGraphics As System.Drawing.Graphics = e.Graphics
         myGraphics.DrawLine(myPen, 10, 80, 1010, 80)
+        myPen.Dispose()
     End Sub
 
 
