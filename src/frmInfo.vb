@@ -29,7 +29,7 @@ Public Class frmInfo
         Try
             Process.Start(GARNELIA_MAIL)
         Catch ex As Exception
-
+            MsgBox("The e-mail link " & GARNELIA_MAIL & " could not be opened!" & vbCrLf & "Please write via your e-mail program.", vbExclamation)
         End Try
     End Sub
 
@@ -44,7 +44,7 @@ Public Class frmInfo
         Try
             Process.Start(GARNELIA_WEBSITE)
         Catch ex As Exception
-            MsgBox("The website %1 could not be opened!" & vbCrLf & "Please enter the website via your web browser.", vbExclamation, GARNELIA_WEBSITE)
+            MsgBox("The website " & GARNELIA_WEBSITE & " could not be opened!" & vbCrLf & "Please enter the website via your web browser.", vbExclamation)
         End Try
 
     End Sub

@@ -21,7 +21,9 @@ Public Class InfoTests
                      info.lblVersion.Text)
 
         ' With no handler for mailto: the mail picture's Catch keeps the dialog open.
-        Raise(info.picGarneliaMail, "OnClick", EventArgs.Empty)
+        Using ok = MessageBoxes.Answer(DialogResult.OK)
+            Raise(info.picGarneliaMail, "OnClick", EventArgs.Empty)
+        End Using
         Assert.False(info.IsDisposed)
 
         Raise(info, "OnKeyUp", New KeyEventArgs(Keys.Escape))
