@@ -20,7 +20,8 @@ Public Class InfoTests
         Assert.Equal("Version " & FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion & " (" & File.GetLastWriteTime(demoExe).ToString("d") & ")",
                      info.lblVersion.Text)
 
-        ' With no handler for mailto: the mail picture's Catch keeps the dialog open.
+        ' With no handler for mailto: the mail picture's Catch shows a box, answered here, and keeps
+        ' the dialog open.
         Using ok = MessageBoxes.Answer(DialogResult.OK)
             Raise(info.picGarneliaMail, "OnClick", EventArgs.Empty)
         End Using
