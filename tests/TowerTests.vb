@@ -99,7 +99,7 @@ Public Class TowerTests
         End Using
     End Sub
 
-    ''' <summary>Each tower's and tier's handler is separate code in frmMain.3, .4 and .5.</summary>
+    ''' <summary>Each tower's and tier's handler is separate code, spread over three frmMain files.</summary>
     <Fact>
     Public Sub ChoosingAModeReachesTheTowerOnEveryTowerAndTier()
         Using form = Searched(4)
@@ -134,7 +134,7 @@ Public Class TowerTests
         End Using
     End Sub
 
-    ''' <summary>frmMain.3, .4 and .5 each write the failure branch in their own way.</summary>
+    ''' <summary>Those three frmMain files each write the failure branch in their own way.</summary>
     <Fact>
     Public Sub WithNoTowerAnsweringAChosenModeChangesNothing()
         Using form = Searched(0)
