@@ -30,9 +30,9 @@ Partial Public Class frmMain
         ' handler again.
         Dim senderObject As Object
         Dim noArgs As System.EventArgs = Nothing
-        Dim locationID As Integer, serial0 As Integer, serial1 As Integer, serial2 As Integer
+        Dim locationID As Integer, typeCode As Integer, batchCode As Integer, serialCode As Integer
         Dim i As Integer
-        Dim state7, state6, state5, state4, state3 As Char
+        Dim tier1, tier2, tier3, tier4, tier5 As Char
 
         txt_list.Text = ""
         ' All four tower panels are disabled before the search, so a tower that has been unplugged
@@ -60,7 +60,7 @@ Partial Public Class frmMain
         ' write information about devices
         For i = 1 To device_number
             ' Get Status of specific dvice and make GUI up to date
-            return_value = dll_comm.GetDeviceStatus(i, state7, state6, state5, state4, state3)
+            return_value = dll_comm.GetDeviceStatus(i, tier1, tier2, tier3, tier4, tier5)
             ' Only 1 counts as success. Any other value asks the operator whether to retry or
             ' cancel.
             If Not (return_value = 1) Then
@@ -92,15 +92,15 @@ Partial Public Class frmMain
             End If
 
             ' update specific ST (update states and GUI)
-            Call Refresh_Signaltower(i, state7, state6, state5, state4, state3)
+            Call Refresh_Signaltower(i, tier1, tier2, tier3, tier4, tier5)
 
             txt_list.Text &= "Device ID:" & i & vbCrLf
 
             ' write serialID of specific device to text box
-            If (dll_comm.GetDeviceSerial(i, serial0, serial1, serial2) <> 0) Then
+            If (dll_comm.GetDeviceSerial(i, typeCode, batchCode, serialCode) <> 0) Then
                 ' The serial is printed as its three parts joined by dashes, for example 12-345-6.
                 ' It is only printed when the call returns nonzero.
-                txt_list.Text &= "Serial ID:" & serial0 & "-" & serial1 & "-" & serial2 & vbCrLf
+                txt_list.Text &= "Serial ID:" & typeCode & "-" & batchCode & "-" & serialCode & vbCrLf
             End If
             ' write location of specific device to text box
             If (dll_comm.GetDeviceLocation(i, locationID) <> 0) Then

@@ -56,10 +56,10 @@ Public Class TowerTests
     Public Sub SearchListsTheTowersFoundAndEnablesOnlyTheirPanels()
         Using form = Searched(2)
             For tower = 1 To 2
-                Dim serial0, serial1, serial2, location As Integer
-                dll_comm.GetDeviceSerial(tower, serial0, serial1, serial2)
+                Dim typeCode, batchCode, serialCode, location As Integer
+                dll_comm.GetDeviceSerial(tower, typeCode, batchCode, serialCode)
                 dll_comm.GetDeviceLocation(tower, location)
-                Assert.Contains("Device ID:" & tower & vbCrLf & "Serial ID:" & serial0 & "-" & serial1 & "-" & serial2 & vbCrLf &
+                Assert.Contains("Device ID:" & tower & vbCrLf & "Serial ID:" & typeCode & "-" & batchCode & "-" & serialCode & vbCrLf &
                                 "Location ID:" & location & vbCrLf, form.txt_list.Text)
             Next
             Assert.StartsWith("2 USB Terminal Element found.", form.txt_list.Text)
