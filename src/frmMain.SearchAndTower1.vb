@@ -15,8 +15,7 @@ Partial Public Class frmMain
     ''' </summary>
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim myPen As New System.Drawing.Pen(Color.Red, 2)
-        Dim myGraphics As System.Drawing.Graphics = e.Graphics
-        myGraphics.DrawLine(myPen, 10, 80, 1010, 80)
+        e.Graphics.DrawLine(myPen, 10, 80, 1010, 80)
         myPen.Dispose()
     End Sub
 
@@ -26,10 +25,6 @@ Partial Public Class frmMain
     ' click event for the search button 
 
     Private Sub btn_list_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_list.Click
-        ' These two are passed only when the retry below restarts the search by calling this
-        ' handler again.
-        Dim senderObject As Object
-        Dim noArgs As System.EventArgs = Nothing
         Dim locationID As Integer, typeCode As Integer, batchCode As Integer, serialCode As Integer
         Dim i As Integer
         Dim tier1, tier2, tier3, tier4, tier5 As Char
@@ -68,7 +63,7 @@ Partial Public Class frmMain
                     ' A retry runs the whole search again from the start, which clears the text
                     ' box and disables every panel first. That search lists every device, so this
                     ' one ends here.
-                    Call btn_list_Click(senderObject, noArgs)
+                    Call btn_list_Click(sender, e)
                     Exit Sub
                 Else
                     ' Cancel leaves the remaining devices unlisted and skips "... ready!".
