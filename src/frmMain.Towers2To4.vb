@@ -11,14 +11,14 @@ Partial Public Class frmMain
     Private Sub S2_T2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S2_T2.Click
         ' Argument order is the station number, then one string for each position from 1 to 5.
         return_value = SetDeviceStatus(2, "X", "0", "X", "X", "X")
-        ' The picture, list and States change only when the device returns 1. On any other result
+        ' The picture, list and states change only when the device returns 1. On any other result
         ' the panel keeps showing the previous state.
         If return_value = 1 Then
             p2_2.Image = My.Resources.LAMP_EMPTY_36x34
             ' Clearing the selection raises SelectedIndexChanged on this list. Index -1 matches
             ' none of the checks there, so no second device call is made.
             ST2_ListBox2.SelectedIndex = -1
-            States(2, 2) = 0
+            states(2, 2) = 0
         End If
     End Sub
 
@@ -33,26 +33,26 @@ Partial Public Class frmMain
         If ST2_ListBox2.SelectedIndex = 0 Then
             return_value = SetDeviceStatus(2, "X", "1", "X", "X", "X")
             ' If the device does not return 1, the list keeps the new selection while the picture
-            ' and States keep their old values.
+            ' and states keep their old values.
             If return_value = 1 Then
-                ' All three modes use the same blue picture, so only States records which mode is
+                ' All three modes use the same blue picture, so only states records which mode is
                 ' active.
                 p2_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(2, 2) = 1
+                states(2, 2) = 1
             End If
         End If
         If ST2_ListBox2.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(2, "X", "2", "X", "X", "X")
             If return_value = 1 Then
                 p2_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(2, 2) = 2
+                states(2, 2) = 2
             End If
         End If
         If ST2_ListBox2.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(2, "X", "3", "X", "X", "X")
             If return_value = 1 Then
                 p2_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(2, 2) = 3
+                states(2, 2) = 3
             End If
         End If
     End Sub
@@ -62,7 +62,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p2_3.Image = My.Resources.LAMP_EMPTY_36x34
             ST2_ListBox3.SelectedIndex = -1
-            States(2, 3) = 0
+            states(2, 3) = 0
         End If
     End Sub
 
@@ -75,21 +75,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(2, "X", "X", "1", "X", "X")
             If return_value = 1 Then
                 p2_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(2, 3) = 1
+                states(2, 3) = 1
             End If
         End If
         If ST2_ListBox3.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(2, "X", "X", "2", "X", "X")
             If return_value = 1 Then
                 p2_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(2, 3) = 2
+                states(2, 3) = 2
             End If
         End If
         If ST2_ListBox3.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(2, "X", "X", "3", "X", "X")
             If return_value = 1 Then
                 p2_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(2, 3) = 3
+                states(2, 3) = 3
             End If
         End If
 
@@ -103,7 +103,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p2_4.Image = My.Resources.LAMP_EMPTY_36x34
             ST2_ListBox4.SelectedIndex = -1
-            States(2, 4) = 0
+            states(2, 4) = 0
         End If
 
     End Sub
@@ -116,21 +116,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(2, "X", "X", "X", "1", "X")
             If return_value = 1 Then
                 p2_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(2, 4) = 1
+                states(2, 4) = 1
             End If
         End If
         If ST2_ListBox4.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(2, "X", "X", "X", "2", "X")
             If return_value = 1 Then
                 p2_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(2, 4) = 2
+                states(2, 4) = 2
             End If
         End If
         If ST2_ListBox4.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(2, "X", "X", "X", "3", "X")
             If return_value = 1 Then
                 p2_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(2, 4) = 3
+                states(2, 4) = 3
             End If
         End If
 
@@ -144,7 +144,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p2_5.Image = My.Resources.LAMP_EMPTY_36x34
             ST2_ListBox5.SelectedIndex = -1
-            States(2, 5) = 0
+            states(2, 5) = 0
         End If
     End Sub
     ''' <summary>
@@ -155,21 +155,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(2, "X", "X", "X", "X", "1")
             If return_value = 1 Then
                 p2_5.Image = My.Resources.LAMP_RED_ON_36x34
-                States(2, 5) = 1
+                states(2, 5) = 1
             End If
         End If
         If ST2_ListBox5.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(2, "X", "X", "X", "X", "2")
             If return_value = 1 Then
                 p2_5.Image = My.Resources.LAMP_RED_ON_36x34
-                States(2, 5) = 2
+                states(2, 5) = 2
             End If
         End If
         If ST2_ListBox5.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(2, "X", "X", "X", "X", "3")
             If return_value = 1 Then
                 p2_5.Image = My.Resources.LAMP_RED_ON_36x34
-                States(2, 5) = 3
+                states(2, 5) = 3
             End If
         End If
     End Sub
@@ -186,7 +186,7 @@ Partial Public Class frmMain
             ' As with station 2, clearing the list fires its handler with index -1, which sends
             ' nothing.
             ST3_ListBox1.SelectedIndex = -1
-            States(3, 1) = 0
+            states(3, 1) = 0
         End If
     End Sub
 
@@ -198,21 +198,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(3, "1", "X", "X", "X", "X")
             If return_value = 1 Then
                 p3_1.Image = My.Resources.LAMP_WHITE_ON_36x34
-                States(3, 1) = 1
+                states(3, 1) = 1
             End If
         End If
         If ST3_ListBox1.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(3, "2", "X", "X", "X", "X")
             If return_value = 1 Then
                 p3_1.Image = My.Resources.LAMP_WHITE_ON_36x34
-                States(3, 1) = 2
+                states(3, 1) = 2
             End If
         End If
         If ST3_ListBox1.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(3, "3", "X", "X", "X", "X")
             If return_value = 1 Then
                 p3_1.Image = My.Resources.LAMP_WHITE_ON_36x34
-                States(3, 1) = 3
+                states(3, 1) = 3
             End If
         End If
 
@@ -223,7 +223,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p3_2.Image = My.Resources.LAMP_EMPTY_36x34
             ST3_ListBox2.SelectedIndex = -1
-            States(3, 2) = 0
+            states(3, 2) = 0
         End If
     End Sub
 
@@ -232,21 +232,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(3, "X", "1", "X", "X", "X")
             If return_value = 1 Then
                 p3_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(3, 2) = 1
+                states(3, 2) = 1
             End If
         End If
         If ST3_ListBox2.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(3, "X", "2", "X", "X", "X")
             If return_value = 1 Then
                 p3_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(3, 2) = 2
+                states(3, 2) = 2
             End If
         End If
         If ST3_ListBox2.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(3, "X", "3", "X", "X", "X")
             If return_value = 1 Then
                 p3_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(3, 2) = 3
+                states(3, 2) = 3
             End If
         End If
 
@@ -257,7 +257,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p3_3.Image = My.Resources.LAMP_EMPTY_36x34
             ST3_ListBox3.SelectedIndex = -1
-            States(3, 3) = 0
+            states(3, 3) = 0
         End If
     End Sub
 
@@ -266,21 +266,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(3, "X", "X", "1", "X", "X")
             If return_value = 1 Then
                 p3_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(3, 3) = 1
+                states(3, 3) = 1
             End If
         End If
         If ST3_ListBox3.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(3, "X", "X", "2", "X", "X")
             If return_value = 1 Then
                 p3_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(3, 3) = 2
+                states(3, 3) = 2
             End If
         End If
         If ST3_ListBox3.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(3, "X", "X", "3", "X", "X")
             If return_value = 1 Then
                 p3_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(3, 3) = 3
+                states(3, 3) = 3
             End If
         End If
 
@@ -291,7 +291,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p3_4.Image = My.Resources.LAMP_EMPTY_36x34
             ST3_ListBox4.SelectedIndex = -1
-            States(3, 4) = 0
+            states(3, 4) = 0
         End If
 
     End Sub
@@ -300,21 +300,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(3, "X", "X", "X", "1", "X")
             If return_value = 1 Then
                 p3_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(3, 4) = 1
+                states(3, 4) = 1
             End If
         End If
         If ST3_ListBox4.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(3, "X", "X", "X", "2", "X")
             If return_value = 1 Then
                 p3_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(3, 4) = 2
+                states(3, 4) = 2
             End If
         End If
         If ST3_ListBox4.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(3, "X", "X", "X", "3", "X")
             If return_value = 1 Then
                 p3_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(3, 4) = 3
+                states(3, 4) = 3
             End If
         End If
 
@@ -325,7 +325,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p3_5.Image = My.Resources.LAMP_EMPTY_36x34
             ST3_ListBox5.SelectedIndex = -1
-            States(3, 5) = 0
+            states(3, 5) = 0
         End If
     End Sub
     Private Sub ST3_ListBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ST3_ListBox5.SelectedIndexChanged
@@ -333,28 +333,28 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(3, "X", "X", "X", "X", "1")
             If return_value = 1 Then
                 p3_5.Image = My.Resources.LAMP_RED_ON_36x34
-                States(3, 5) = 1
+                states(3, 5) = 1
             End If
         End If
         If ST3_ListBox5.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(3, "X", "X", "X", "X", "2")
             If return_value = 1 Then
                 p3_5.Image = My.Resources.LAMP_RED_ON_36x34
-                States(3, 5) = 2
+                states(3, 5) = 2
             End If
         End If
         If ST3_ListBox5.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(3, "X", "X", "X", "X", "3")
             If return_value = 1 Then
                 p3_5.Image = My.Resources.LAMP_RED_ON_36x34
-                States(3, 5) = 3
+                states(3, 5) = 3
             End If
         End If
     End Sub
 
 
     ''' <summary>
-    ''' Station 4 handlers differ from station 3 only in the first argument and the States row they
+    ''' Station 4 handlers differ from station 3 only in the first argument and the states row they
     ''' write.
     ''' </summary>
     Private Sub S4_T1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles S4_T1.Click
@@ -362,7 +362,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p4_1.Image = My.Resources.LAMP_EMPTY_36x34
             ST4_ListBox1.SelectedIndex = -1
-            States(4, 1) = 0
+            states(4, 1) = 0
         End If
     End Sub
 
@@ -375,21 +375,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(4, "1", "X", "X", "X", "X")
             If return_value = 1 Then
                 p4_1.Image = My.Resources.LAMP_WHITE_ON_36x34
-                States(4, 1) = 1
+                states(4, 1) = 1
             End If
         End If
         If ST4_ListBox1.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(4, "2", "X", "X", "X", "X")
             If return_value = 1 Then
                 p4_1.Image = My.Resources.LAMP_WHITE_ON_36x34
-                States(4, 1) = 2
+                states(4, 1) = 2
             End If
         End If
         If ST4_ListBox1.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(4, "3", "X", "X", "X", "X")
             If return_value = 1 Then
                 p4_1.Image = My.Resources.LAMP_WHITE_ON_36x34
-                States(4, 1) = 3
+                states(4, 1) = 3
             End If
         End If
 
@@ -400,7 +400,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p4_2.Image = My.Resources.LAMP_EMPTY_36x34
             ST4_ListBox2.SelectedIndex = -1
-            States(4, 2) = 0
+            states(4, 2) = 0
         End If
     End Sub
 
@@ -409,21 +409,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(4, "X", "1", "X", "X", "X")
             If return_value = 1 Then
                 p4_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(4, 2) = 1
+                states(4, 2) = 1
             End If
         End If
         If ST4_ListBox2.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(4, "X", "2", "X", "X", "X")
             If return_value = 1 Then
                 p4_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(4, 2) = 2
+                states(4, 2) = 2
             End If
         End If
         If ST4_ListBox2.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(4, "X", "3", "X", "X", "X")
             If return_value = 1 Then
                 p4_2.Image = My.Resources.LAMP_BLUE_ON_36x34
-                States(4, 2) = 3
+                states(4, 2) = 3
             End If
         End If
 
@@ -434,7 +434,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p4_3.Image = My.Resources.LAMP_EMPTY_36x34
             ST4_ListBox3.SelectedIndex = -1
-            States(4, 3) = 0
+            states(4, 3) = 0
         End If
     End Sub
 
@@ -443,21 +443,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(4, "X", "X", "1", "X", "X")
             If return_value = 1 Then
                 p4_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(4, 3) = 1
+                states(4, 3) = 1
             End If
         End If
         If ST4_ListBox3.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(4, "X", "X", "2", "X", "X")
             If return_value = 1 Then
                 p4_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(4, 3) = 2
+                states(4, 3) = 2
             End If
         End If
         If ST4_ListBox3.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(4, "X", "X", "3", "X", "X")
             If return_value = 1 Then
                 p4_3.Image = My.Resources.LAMP_GREEN_ON_36x34
-                States(4, 3) = 3
+                states(4, 3) = 3
             End If
         End If
 
@@ -468,7 +468,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p4_4.Image = My.Resources.LAMP_EMPTY_36x34
             ST4_ListBox4.SelectedIndex = -1
-            States(4, 4) = 0
+            states(4, 4) = 0
         End If
 
     End Sub
@@ -477,21 +477,21 @@ Partial Public Class frmMain
             return_value = SetDeviceStatus(4, "X", "X", "X", "1", "X")
             If return_value = 1 Then
                 p4_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(4, 4) = 1
+                states(4, 4) = 1
             End If
         End If
         If ST4_ListBox4.SelectedIndex = 1 Then
             return_value = SetDeviceStatus(4, "X", "X", "X", "2", "X")
             If return_value = 1 Then
                 p4_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(4, 4) = 2
+                states(4, 4) = 2
             End If
         End If
         If ST4_ListBox4.SelectedIndex = 2 Then
             return_value = SetDeviceStatus(4, "X", "X", "X", "3", "X")
             If return_value = 1 Then
                 p4_4.Image = My.Resources.LAMP_YELLOW_ON_36x34
-                States(4, 4) = 3
+                states(4, 4) = 3
             End If
         End If
 
@@ -506,7 +506,7 @@ Partial Public Class frmMain
         If return_value = 1 Then
             p4_5.Image = My.Resources.LAMP_EMPTY_36x34
             ST4_ListBox5.SelectedIndex = -1
-            States(4, 5) = 0
+            states(4, 5) = 0
         End If
     End Sub
 
